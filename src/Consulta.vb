@@ -97,10 +97,10 @@ Public Class Consulta
             Dim xmlDatosSalida As New System.Xml.XmlDocument()
             xmlDatosSalida.LoadXml(strDatosSalida)
             fileOutput = System.Windows.Forms.Application.ExecutablePath()
-            ' The "\" string is taken as a one-character array. The reply goes next to the
-            ' executable as Salida.xml and replaces the previous one on every run.
-            LastDirSeparator = fileOutput.LastIndexOfAny("\")
-            fileOutput = fileOutput.Substring(0, LastDirSeparator) & "\Salida.xml"
+            ' The path ends its folder with "\" on Windows and "/" under Mono. The reply goes next
+            ' to the executable as Salida.xml and replaces the previous one on every run.
+            LastDirSeparator = fileOutput.LastIndexOfAny("\/".ToCharArray())
+            fileOutput = fileOutput.Substring(0, LastDirSeparator + 1) & "Salida.xml"
             ' Set before Save, so if Save fails the catch appends the error after this message.
             txtRespuesta.Text = "Fichero de respuesta generado. Está en " & fileOutput
             xmlDatosSalida.CreateXmlDeclaration("1.0", "UTF-8", "")

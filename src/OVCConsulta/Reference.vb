@@ -16,11 +16,20 @@ Namespace OVCConsulta
     Public Class OVCConsulta
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
+        ''' <summary>
+        ''' The appSettings entry OVCConsulta.OVCConsulta of the program's config file, or Nothing.
+        ''' It is read once, before the first instance: under Mono, making a SOAP client can hand
+        ''' the configuration over to System.Web, which no longer sees the program's appSettings.
+        ''' </summary>
+        Private Shared ReadOnly urlConfigurada As String = System.Configuration.ConfigurationManager.AppSettings("OVCConsulta.OVCConsulta")
+        
         Public Sub New()
             MyBase.New
-            ' Every new instance starts with this endpoint. Assign Url after construction to use
-            ' another host; it is read on each call, so a change applies to the next call.
+            ' Every new instance starts with this endpoint, or with the configured one. Assign Url
+            ' after construction to use another host; it is read on each call, so a change applies
+            ' to the next call.
             Me.Url = "https://ovc2.catastro.meh.es/ovcservwebpre/ovcswconsulta/ovcconsulta.asmx"
+            If Not urlConfigurada Is Nothing Then Me.Url = urlConfigurada
         End Sub
         
         ''' <summary>
