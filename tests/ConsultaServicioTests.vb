@@ -3,8 +3,11 @@
 ''' </summary>
 Public Class ConsultaServicioTests
 
-    Public Sub New()
-        ArrancarServicio()
+    ' The stand-in listens at the address that App.config gives the proxy.
+    Shared Sub New()
+        Dim servicio As New Threading.Thread(Sub() Global.OVCConsulta.Servicio.Main({"18765"})) With {.IsBackground = True}
+        servicio.Start()
+        Threading.Thread.Sleep(1000)
     End Sub
 
     ''' <summary>
@@ -76,7 +79,12 @@ Public Class ConsultaServicioTests
             Dim firmado As New XmlDocument
             firmado.LoadXml(formulario.Firmar(Sobre("<ConsultaBI_In xmlns='http://www.catastro.meh.es/'><ovc_consulta_datos_in><solicitante><finalidad>ESTUDIO</finalidad></solicitante><lden><den><idp_in><nif>12345678Z</nif></idp_in></den></lden></ovc_consulta_datos_in></ConsultaBI_In>")))
             Dim proxy As New OVCConsulta.OVCConsulta
-            Dim informe As XmlNode = proxy.EndObtenerConsulta(proxy.BeginObtenerConsulta(firmado, Nothing, Nothing))
+            Dim llamada As IAsyncResult = proxy.BeginObtenerConsulta(firmado, Nothing, Nothing)
+            ' The window keeps answering while the call runs, as it does in the program.
+            Do Until llamada.IsCompleted
+                Application.DoEvents()
+            Loop
+            Dim informe As XmlNode = proxy.EndObtenerConsulta(llamada)
             Assert.Equal("prueba", informe.LocalName)
             Assert.Equal(2, informe.SelectNodes("//*[local-name()='bicec']").Count)
         End Using

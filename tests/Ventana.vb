@@ -5,19 +5,6 @@ Friend Module Ventana
 
     Friend Const Certificado As String = "CN=Prueba, O=Pruebas"
 
-    ' The service stand-in listens at the address that App.config gives the proxy.
-    Private ReadOnly servicio As New Lazy(Of Boolean)(
-        Function()
-            Dim hilo As New Threading.Thread(Sub() Global.OVCConsulta.Servicio.Main({"18765"})) With {.IsBackground = True}
-            hilo.Start()
-            Threading.Thread.Sleep(500)
-            Return True
-        End Function)
-
-    Friend Sub ArrancarServicio()
-        Dim arrancado As Boolean = servicio.Value
-    End Sub
-
     Friend Function Abrir() As Consulta
         Dim formulario As New Consulta
         formulario.Show()

@@ -31,6 +31,8 @@ Public Module Servicio
             End Try
             Dim datos() As Byte = System.Text.Encoding.UTF8.GetBytes("<?xml version='1.0' encoding='utf-8'?><soap:Envelope xmlns:soap='" & SoapNs & "'><soap:Body>" & respuesta & "</soap:Body></soap:Envelope>")
             contexto.Response.ContentType = "text/xml; charset=utf-8"
+            ' Each reply closes its connection: under Mono a kept-alive one can leave the next call hanging.
+            contexto.Response.KeepAlive = False
             contexto.Response.OutputStream.Write(datos, 0, datos.Length)
             contexto.Response.Close()
         Loop
