@@ -12,19 +12,13 @@ Namespace Security
     Public Class MessageSignature
         Inherits SignedXml
 
-        Private token As Tokens.X509SecurityToken
-
         Public Sub New(ByVal document As System.Xml.XmlDocument)
             MyBase.New(document)
             SignedInfo.CanonicalizationMethod = XmlDsigExcC14NTransformUrl
         End Sub
 
-        Public Property SigningToken() As Tokens.X509SecurityToken
-            Get
-                Return token
-            End Get
+        Public WriteOnly Property SigningToken() As Tokens.X509SecurityToken
             Set(ByVal value As Tokens.X509SecurityToken)
-                token = value
                 SigningKey = value.Certificate.Key
             End Set
         End Property

@@ -20,10 +20,9 @@ Namespace Security.X509
             Return New X509CertificateStore(storeName)
         End Function
 
-        Public Function OpenRead() As Boolean
+        Public Sub OpenRead()
             store.Open(OpenFlags.ReadOnly)
-            Return True
-        End Function
+        End Sub
 
         Public ReadOnly Property Certificates() As X509CertificateCollection
             Get
