@@ -9,7 +9,8 @@ puerto=${OVC_PUERTO:-8765}
 dotnet build stubs/OVCConsulta -v q -nologo
 bash stubs/certificado.sh
 mono stubs/OVCConsulta/bin/Debug/net48/OVCConsulta.exe "$puerto" &
-trap 'kill $!' EXIT
+servicio=$!
+trap 'kill $servicio' EXIT
 cat > src/bin/Debug/net48/ClienteEjemploFirma.exe.config <<CONFIG
 <?xml version="1.0" encoding="utf-8"?>
 <configuration>
