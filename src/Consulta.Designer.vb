@@ -24,6 +24,7 @@ Partial Class Consulta
         Me.rblBusquedaRC = New System.Windows.Forms.RadioButton
         Me.rbBienRC = New System.Windows.Forms.RadioButton
         Me.rbBienPolPar = New System.Windows.Forms.RadioButton
+        Me.pnlBien = New System.Windows.Forms.Panel
         Me.txtRC = New System.Windows.Forms.TextBox
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
@@ -119,16 +120,25 @@ Partial Class Consulta
         Me.rblBusquedaRC.TabIndex = 8
         Me.rblBusquedaRC.Text = "Referencia Catastral"
         '
+        'pnlBien
+        '
+        Me.pnlBien.Controls.Add(Me.rbBienPolPar)
+        Me.pnlBien.Controls.Add(Me.rbBienRC)
+        Me.pnlBien.Location = New System.Drawing.Point(80, 288)
+        Me.pnlBien.Name = "pnlBien"
+        Me.pnlBien.Size = New System.Drawing.Size(112, 56)
+        Me.pnlBien.TabIndex = 9
+        '
         'rbBienRC
         '
-        Me.rbBienRC.Location = New System.Drawing.Point(80, 288)
+        Me.rbBienRC.Location = New System.Drawing.Point(0, 0)
         Me.rbBienRC.Name = "rbBienRC"
         Me.rbBienRC.TabIndex = 9
         Me.rbBienRC.Text = "RC:"
         '
         'rbBienPolPar
         '
-        Me.rbBienPolPar.Location = New System.Drawing.Point(80, 320)
+        Me.rbBienPolPar.Location = New System.Drawing.Point(0, 32)
         Me.rbBienPolPar.Name = "rbBienPolPar"
         Me.rbBienPolPar.Size = New System.Drawing.Size(112, 24)
         Me.rbBienPolPar.TabIndex = 11
@@ -270,8 +280,7 @@ Partial Class Consulta
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.rbBienPolPar)
-        Me.Controls.Add(Me.rbBienRC)
+        Me.Controls.Add(Me.pnlBien)
         Me.Controls.Add(Me.rblBusquedaRC)
         Me.Controls.Add(Me.rblBusquedaNIF)
         Me.Controls.Add(Me.Label4)
@@ -307,6 +316,7 @@ Partial Class Consulta
     Friend WithEvents rblBusquedaRC As System.Windows.Forms.RadioButton
     Friend WithEvents rbBienRC As System.Windows.Forms.RadioButton
     Friend WithEvents rbBienPolPar As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlBien As System.Windows.Forms.Panel
     Friend WithEvents DDListCertifi As System.Windows.Forms.ComboBox
     Friend WithEvents btnObtenerConsulta As System.Windows.Forms.Button
 

@@ -187,7 +187,7 @@ Public Class Consulta
             '7.1.1. Atributos
             atributos = New Catastro.Atributosr
             ' Opcional si es nulo asume la fecha del sistema
-            atributos.TimeStamp = "07/06/2005 12:00:13"
+            atributos.TimeStamp = Now.ToString("dd/MM/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
             datosConentrada.control = atributos
 
             '7.1.2. Identificación Solicitante. 
@@ -617,6 +617,7 @@ Public Class Consulta
                 Me.txtRC.Enabled = True
                 Me.txtRC.ReadOnly = False
                 Me.rbBienPolPar.Checked = False
+                Me.rblBusquedaNIF.Checked = False
                 Me.txtProvinciaINE.Enabled = False
                 Me.txtMunicipioINE.Enabled = False
                 Me.txtPoligono.Enabled = False
@@ -643,6 +644,7 @@ Public Class Consulta
                 Me.txtRC.Enabled = False
                 Me.txtRC.ReadOnly = True
                 Me.rbBienRC.Checked = False
+                Me.rblBusquedaNIF.Checked = False
                 Me.txtProvinciaINE.Enabled = True
                 Me.txtMunicipioINE.Enabled = True
                 Me.txtPoligono.Enabled = True

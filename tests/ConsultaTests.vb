@@ -24,6 +24,8 @@ Public Class ConsultaTests
             Assert.False(Control(Of RadioButton)(formulario, "rbBienPolPar").Checked)
             Elegir(formulario, "rblBusquedaRC")
             Assert.Equal("", habilitados())
+            Elegir(formulario, "rbBienRC")
+            Assert.True(Control(Of RadioButton)(formulario, "rblBusquedaRC").Checked)
             Elegir(formulario, "rblBusquedaNIF")
             Assert.Equal("txtNif", habilitados())
         End Using

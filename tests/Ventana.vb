@@ -13,7 +13,7 @@ Friend Module Ventana
     End Function
 
     Friend Function Control(Of T As Control)(ByVal formulario As Consulta, ByVal nombre As String) As T
-        Return CType(formulario.Controls(nombre), T)
+        Return CType(formulario.Controls.Find(nombre, True)(0), T)
     End Function
 
     ''' <summary>
