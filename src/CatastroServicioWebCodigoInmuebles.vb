@@ -345,10 +345,10 @@ End Class
 Public Class loine
     
     <System.Xml.Serialization.XmlElementAttribute("cp")>  _
-    Public ExtPostalCode As String
+    Public ProvinceCode As String
     
     <System.Xml.Serialization.XmlElementAttribute("cm")>  _
-    Public ExtMunicipality As String
+    Public MunicipalityCode As String
 End Class
 
 ''' <summary>

@@ -313,7 +313,7 @@ Public Class lorus
     ''' Element cpp holding the type also named cpp.
     ''' </summary>
     <System.Xml.Serialization.XmlElementAttribute("cpp")> _
-    Public ProvinceTown As ProvinceTownCode
+    Public PolygonParcel As PolygonParcel
     <System.Xml.Serialization.XmlElementAttribute("npa")> _
     Public PlaceName As String
     <System.Xml.Serialization.XmlElementAttribute("cpaj")> _
@@ -321,11 +321,11 @@ Public Class lorus
 End Class
 
 <System.Xml.Serialization.XmlTypeAttribute("cpp", Namespace:="http://www.catastro.meh.es/")> _
-Public Class ProvinceTownCode
+Public Class PolygonParcel
     <System.Xml.Serialization.XmlElementAttribute("cpo")> _
-    Public ProvinceCode As String
+    Public Polygon As String
     <System.Xml.Serialization.XmlElementAttribute("cpa")> _
-    Public TownCode As String
+    Public Parcel As String
 End Class
 
 <System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.catastro.meh.es/")> _

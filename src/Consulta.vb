@@ -174,9 +174,9 @@ Public Class Consulta
         Dim den As Catastro.DenominationRecord
         Dim idbil As Catastro.idbil
         Dim rcl As Catastro.CadastralParcel
-        Dim rrl As Catastro.RoadReference
+        Dim rrl As Catastro.PolygonParcelReference
         Dim loine As Catastro.loine
-        Dim cpp As Catastro.PostalCodeInput
+        Dim cpp As Catastro.PolygonParcelInput
         Dim idp As Catastro.PersonInput
 
         'Datos Entrada
@@ -250,26 +250,26 @@ Public Class Consulta
                     ' La busqueda de bienes inmuebles es por polígono y parcela
                     ' Localizacion del bien inmueble que se refiere a Provincia y Municipio según el nomancaltor del Instituto Nacional de Estadística (INE)
                     ' 1 Código de la provincia según el INE. Dos dígitos
-                    rrl = New Catastro.RoadReference
+                    rrl = New Catastro.PolygonParcelReference
                     loine = New Catastro.loine
-                    cpp = New Catastro.PostalCodeInput
+                    cpp = New Catastro.PolygonParcelInput
 
                     ' Pads even when the box is empty: "" becomes "00" and "7" becomes "07". The
                     ' municipality likewise gives "000" or "005". The LostFocus handlers, by
                     ' contrast, skip empty boxes.
-                    loine.PostalCode = Me.txtProvinciaINE.Text.Trim.PadLeft(2, "0")
+                    loine.ProvinceCode = Me.txtProvinciaINE.Text.Trim.PadLeft(2, "0")
                     ' Código del municipio según el INE. Tres dígitos
                     loine.MunicipalityCode = Me.txtMunicipioINE.Text.Trim.PadLeft(3, "0")
                     ' Polygon and parcel are not padded here. Their zero-padding to 3 and 5 digits
                     ' comes only from the LostFocus handlers, so a value the focus never left goes
                     ' out as typed.
-                    cpp.PostalCodeOne = Me.txtPoligono.Text.Trim()
-                    ' An empty parcel leaves PostalCodeAlternate unset.
+                    cpp.Polygon = Me.txtPoligono.Text.Trim()
+                    ' An empty parcel leaves cpp.Parcel unset.
                     If Me.txtParcela.Text.Trim <> "" Then
-                        cpp.PostalCodeAlternate = Me.txtParcela.Text.Trim()
+                        cpp.Parcel = Me.txtParcela.Text.Trim()
                     End If
                     rrl.loine = loine
-                    rrl.PostalCodeInput = cpp
+                    rrl.PolygonParcelInput = cpp
                     idbil.Item = rrl
                 End If
 

@@ -144,29 +144,29 @@ Namespace Catastro
     End Class
     
     <System.Xml.Serialization.XmlTypeAttribute("cpp_in", [Namespace]:="http://www.catastro.meh.es/")>  _
-    Public Class PostalCodeInput
+    Public Class PolygonParcelInput
         
         <System.Xml.Serialization.XmlElementAttribute("cpo")>  _
-        Public PostalCodeOne As String
+        Public Polygon As String
         
         <System.Xml.Serialization.XmlElementAttribute("cpa")>  _
-        Public PostalCodeAlternate As String
+        Public Parcel As String
     End Class
     
     <System.Xml.Serialization.XmlTypeAttribute("rrl", [Namespace]:="http://www.catastro.meh.es/")>  _
-    Public Class RoadReference
+    Public Class PolygonParcelReference
         
         Public loine As loine
         
         <System.Xml.Serialization.XmlElementAttribute("cpp_in")>  _
-        Public PostalCodeInput As PostalCodeInput
+        Public PolygonParcelInput As PolygonParcelInput
     End Class
     
     <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.catastro.meh.es/")>  _
     Public Class loine
         
         <System.Xml.Serialization.XmlElementAttribute("cp")>  _
-        Public PostalCode As String
+        Public ProvinceCode As String
         
         <System.Xml.Serialization.XmlElementAttribute("cm")>  _
         Public MunicipalityCode As String
@@ -177,11 +177,11 @@ Namespace Catastro
         
         ''' <summary>
         ''' The runtime type of Item picks the element: a CadastralParcel is written as rcl and a
-        ''' RoadReference as rrl. When reading, the element name picks the type. A Nothing Item
+        ''' PolygonParcelReference as rrl. When reading, the element name picks the type. A Nothing Item
         ''' writes neither element, and any other type makes serialization throw.
         ''' </summary>
         <System.Xml.Serialization.XmlElementAttribute("rcl", GetType(CadastralParcel)),  _
-         System.Xml.Serialization.XmlElementAttribute("rrl", GetType(RoadReference))>  _
+         System.Xml.Serialization.XmlElementAttribute("rrl", GetType(PolygonParcelReference))>  _
         Public Item As Object
     End Class
     
@@ -295,27 +295,27 @@ Namespace Catastro
     End Class
     
     ''' <summary>
-    ''' Same members as PostalCodeInput, but under the schema type name cpp instead of cpp_in. The
+    ''' Same members as PolygonParcelInput, but under the schema type name cpp instead of cpp_in. The
     ''' two classes are not interchangeable in fields declared as one or the other.
     ''' </summary>
     <System.Xml.Serialization.XmlTypeAttribute("cpp", [Namespace]:="http://www.catastro.meh.es/")>  _
-    Public Class PostalCode
+    Public Class PolygonParcel
         
         <System.Xml.Serialization.XmlElementAttribute("cpo")>  _
-        Public PostalCodeOne As String
+        Public Polygon As String
         
         <System.Xml.Serialization.XmlElementAttribute("cpa")>  _
-        Public PostalCodeAlternate As String
+        Public Parcel As String
     End Class
     
     <System.Xml.Serialization.XmlTypeAttribute("rbiu", [Namespace]:="http://www.catastro.meh.es/")>  _
     Public Class RealEstateItem
         
         ''' <summary>
-        ''' A PostalCode is written as cpp and an UrbanUnitReference as rcu. Any other type throws
+        ''' A PolygonParcel is written as cpp and an UrbanUnitReference as rcu. Any other type throws
         ''' when written.
         ''' </summary>
-        <System.Xml.Serialization.XmlElementAttribute("cpp", GetType(PostalCode)),  _
+        <System.Xml.Serialization.XmlElementAttribute("cpp", GetType(PolygonParcel)),  _
          System.Xml.Serialization.XmlElementAttribute("rcu", GetType(UrbanUnitReference))>  _
         Public Item As Object
     End Class
@@ -694,7 +694,7 @@ Namespace Catastro
         Public ZoneCode As String
         
         <System.Xml.Serialization.XmlElementAttribute("cpp")>  _
-        Public PostalCode As PostalCode
+        Public PolygonParcel As PolygonParcel
         
         <System.Xml.Serialization.XmlElementAttribute("npa")>  _
         Public PolygonName As String

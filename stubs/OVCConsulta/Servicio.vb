@@ -116,10 +116,10 @@ Public Module Servicio
                 AndAlso (rcl.ControlCharOne Is Nothing OrElse inmueble.RC.Substring(18, 1) = rcl.ControlCharOne) _
                 AndAlso (rcl.ControlCharTwo Is Nothing OrElse inmueble.RC.Substring(19, 1) = rcl.ControlCharTwo)
         End If
-        Dim rrl As RoadReference = CType(criterio, RoadReference)
-        Return inmueble.Provincia = rrl.loine.PostalCode AndAlso inmueble.Municipio = rrl.loine.MunicipalityCode _
-            AndAlso inmueble.Poligono = rrl.PostalCodeInput.PostalCodeOne _
-            AndAlso (rrl.PostalCodeInput.PostalCodeAlternate Is Nothing OrElse inmueble.Parcela = rrl.PostalCodeInput.PostalCodeAlternate)
+        Dim rrl As PolygonParcelReference = CType(criterio, PolygonParcelReference)
+        Return inmueble.Provincia = rrl.loine.ProvinceCode AndAlso inmueble.Municipio = rrl.loine.MunicipalityCode _
+            AndAlso inmueble.Poligono = rrl.PolygonParcelInput.Polygon _
+            AndAlso (rrl.PolygonParcelInput.Parcel Is Nothing OrElse inmueble.Parcela = rrl.PolygonParcelInput.Parcel)
     End Function
 
 End Module
