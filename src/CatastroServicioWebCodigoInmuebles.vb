@@ -41,9 +41,9 @@ Public Class BuildingBase
     
     ''' <summary>
     ''' idcat and idine are declared here as separate elements. They are also subclasses of
-    ''' BuildingIdentity2, so idbi may hold either one, written with xsi:type.
+    ''' PropertyIdentifierBase, so idbi may hold either one, written with xsi:type.
     ''' </summary>
-    Public idbi As BuildingIdentity2
+    Public idbi As PropertyIdentifierBase
     
     Public idcat As idcat
     
@@ -108,10 +108,10 @@ End Class
 <System.Xml.Serialization.XmlTypeAttribute(TypeName:="idbi", Namespace:="http://www.catastro.meh.es/"),  _
  System.Xml.Serialization.XmlIncludeAttribute(GetType(ClienteEjemploFirma.idine)),  _
  System.Xml.Serialization.XmlIncludeAttribute(GetType(ClienteEjemploFirma.idcat))>  _
-Public Class BuildingIdentity2
+Public Class PropertyIdentifierBase
     
     <System.Xml.Serialization.XmlElementAttribute("cn")>  _
-    Public CountryCode As ItemKind
+    Public Kind As ItemKind
     
     ''' <summary>
     ''' The element is rc of type CadastralRef, so the three refcat elements follow pc1 and pc2

@@ -673,13 +673,13 @@ End Class
 
 <System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.catastro.meh.es/")> _
 Public Class idine
-    Inherits BuildingIdentity2
+    Inherits PropertyIdentifierBase
     Public loine As loine
 End Class
 
 <System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.catastro.meh.es/")> _
 Public Class idcat
-    Inherits BuildingIdentity2
+    Inherits PropertyIdentifierBase
     Public locat As locat
 End Class
 

@@ -448,7 +448,7 @@ Namespace Catastro
         
         Public idpa As PersonIdentifier
         
-        Public idps As PersonIdentifier2
+        Public idps As SubjectIdentity
         
         Public idp_out As idp_out
         

@@ -980,7 +980,7 @@ Namespace Catastro
         <System.Xml.Serialization.XmlElementAttribute("drsp")>  _
         Public OwnershipRecord As OwnershipRecord
         
-        Public idps As PersonIdentifier2
+        Public idps As SubjectIdentity
         
         <System.Xml.Serialization.XmlElementAttribute("df")>  _
         Public Description As SpaceDescription
@@ -1005,7 +1005,7 @@ Namespace Catastro
     End Class
     
     <System.Xml.Serialization.XmlTypeAttribute("idps", [Namespace]:="http://www.catastro.meh.es/")>  _
-    Public Class PersonIdentifier2
+    Public Class SubjectIdentity
         
         ''' <summary>
         ''' Both choices are String, so the runtime type cannot pick the element. The serializer
