@@ -28,7 +28,7 @@ Public Class Consulta
             store = Microsoft.Web.Services2.Security.X509.X509CertificateStore.CurrentUserStore("My")
             store.OpenRead()
 
-            Dim certificates As New Microsoft.Web.Services2.Security.X509.X509CertificateCollection
+            Dim certificates As Microsoft.Web.Services2.Security.X509.X509CertificateCollection
             certificates = store.Certificates
 
             ' With no personal certificates the combo stays empty and SelectedItem stays Nothing,
@@ -69,7 +69,6 @@ Public Class Consulta
             Me.txtRespuesta.Text = ""
             ' Se crea el fichero XML con los datos de entrada y se obtienen solo los datos del cuerpo del Fichero
             xmlConsulta = CrearXMLEntrada()
-            strConsulta = xmlConsulta.OuterXml
             ' Drops the first 196 characters of the serialized text and starts the fragment with a
             ' bare root tag instead. The cut is by position, so anything that changes the length
             ' of the serializer's leading text moves the boundary and yields broken XML.
